@@ -1,0 +1,91 @@
+Imports Janus.Windows.UI.Dock
+
+Partial Public Class NewGroupForm
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Public Sub ShowNewPanelGroupForm(ByVal panelManager As UIPanelManager)
+        Dim pg As New UIPanelGroup()
+        ' The grid edits this same pg object, but the General tab values written after OK replace
+        ' any grid edits to those properties.
+        Me.propertyGrid1.SelectedObject = pg
+
+        ' Items are appended without clearing, so a second call on this form instance lists every
+        ' option twice.
+        FillCombos()
+
+        ' Only OK adds the group; on Cancel pg is dropped and panelManager is left unchanged.
+        If (Me.ShowDialog() = DialogResult.OK) Then
+            pg.DockStyle = CInt(cboDockStyle.SelectedItem)
+            pg.DockState = CInt(cboDockState.SelectedItem)
+            pg.GroupStyle = CInt(cboGroupStyle.SelectedItem)
+            pg.CaptionStyle = CInt(cboCaptionStyle.SelectedItem)
+            pg.StaticGroup = chkEntityPanel.Checked
+            If (chkAllowDrop.Checked) Then
+                pg.AllowPanelDrop = Janus.Windows.UI.InheritableBoolean.True
+            Else
+                pg.AllowPanelDrop = Janus.Windows.UI.InheritableBoolean.False
+            End If
+            If (chkAllowResize.Checked) Then
+                pg.AllowResize = Janus.Windows.UI.InheritableBoolean.True
+            Else
+                pg.AllowResize = Janus.Windows.UI.InheritableBoolean.False
+            End If
+            If (chkAllowDrag.Checked) Then
+                pg.AllowPanelDrag = Janus.Windows.UI.InheritableBoolean.True
+            Else
+                pg.AllowPanelDrag = Janus.Windows.UI.InheritableBoolean.False
+            End If
+
+            Dim panel1 As New Janus.Windows.UI.Dock.UIPanel()
+            Dim panel2 As New Janus.Windows.UI.Dock.UIPanel()
+            panel1.Text = "Child Panel 1"
+            panel2.Text = "Child Panel 2"
+
+            pg.Panels.Add(panel1)
+            pg.Panels.Add(panel2)
+
+            panelManager.Panels.Add(pg)
+            ' AutoHide is applied only after the group is in panelManager.Panels; keep it after
+            ' the Add.
+            pg.AutoHide = Me.chkAutoHide.Checked
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The first item added to each list becomes its default selection, e.g. dock style starts at
+    ''' value 1.
+    ''' </summary>
+    Private Sub FillCombos()
+        cboDockStyle.Items.Add(CType(1, PanelDockStyle))
+        cboDockStyle.Items.Add(CType(2, PanelDockStyle))
+        cboDockStyle.Items.Add(CType(0, PanelDockStyle))
+        cboDockStyle.Items.Add(CType(3, PanelDockStyle))
+        cboDockStyle.SelectedIndex = 0
+
+        cboDockState.Items.Add(CType(0, PanelDockState))
+        cboDockState.Items.Add(CType(1, PanelDockState))
+        cboDockState.SelectedIndex = 0
+
+        cboGroupStyle.Items.Add(CType(2, PanelGroupStyle))
+        cboGroupStyle.Items.Add(CType(3, PanelGroupStyle))
+        cboGroupStyle.Items.Add(CType(4, PanelGroupStyle))
+        cboGroupStyle.Items.Add(CType(0, PanelGroupStyle))
+        cboGroupStyle.Items.Add(CType(1, PanelGroupStyle))
+        cboGroupStyle.SelectedIndex = 0
+
+        cboCaptionStyle.Items.Add(CType(0, PanelCaptionStyle))
+        cboCaptionStyle.Items.Add(CType(2, PanelCaptionStyle))
+        cboCaptionStyle.Items.Add(CType(3, PanelCaptionStyle))
+        cboCaptionStyle.Items.Add(CType(1, PanelCaptionStyle))
+        cboCaptionStyle.SelectedIndex = 0
+
+    End Sub
+
+End Class
