@@ -36,7 +36,7 @@ Public Class PanelEventTests
         Assert.Equal({"PanelAutoHideChanging uipExtra", "PanelAutoHideChanged uipExtra"}, Me.Rows().Where(Function(r) r.Contains("AutoHide")))
         Assert.True(extra.AutoHide)
         Assert.False(extra.Visible)
-        Dim strip As Control = Me.Form.Controls.Cast(Of Control)().Single(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom AndAlso TypeOf c IsNot UIPanelBase)
+        Dim strip As Control = Me.Strip(DockStyle.Bottom)
 
         Press(strip)
         Assert.True(extra.Visible)

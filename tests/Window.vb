@@ -40,6 +40,13 @@ Public MustInherit Class Window
         Raise(control, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
+    ''' <summary>
+    ''' The auto-hide strip at an edge of the window.
+    ''' </summary>
+    Protected Function Strip(ByVal edge As DockStyle) As Control
+        Return Me.Form.Controls.Cast(Of Control)().Single(Function(c) c.Dock = edge AndAlso TypeOf c IsNot UIPanelBase AndAlso TypeOf c IsNot Splitter)
+    End Function
+
     Protected Shared Function Descendants(ByVal control As Control) As IEnumerable(Of Control)
         Return control.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
     End Function

@@ -522,11 +522,17 @@ Namespace Janus.Windows.UI.Dock
                 If images IsNot Nothing AndAlso p.ImageIndex >= 0 AndAlso p.ImageIndex < images.Images.Count Then
                     images.Draw(e.Graphics, r.X + 3, r.Y + 3, p.ImageIndex)
                 End If
-                Dim textArea As Rectangle = If(Me.Vertical, New Rectangle(r.X, r.Y + 22, r.Width, r.Height - 22), New Rectangle(r.X + 22, r.Y, r.Width - 22, r.Height))
+                Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
+                Dim textArea As New Rectangle(r.X + 22, r.Y, r.Width - 22, r.Height)
+                If Me.Vertical Then
+                    e.Graphics.TranslateTransform(r.Right, r.Y + 22)
+                    e.Graphics.RotateTransform(90)
+                    textArea = New Rectangle(0, 0, r.Height - 22, r.Width)
+                End If
                 Using format As New StringFormat With {.LineAlignment = StringAlignment.Center}
-                    If Me.Vertical Then format.FormatFlags = StringFormatFlags.DirectionVertical
                     e.Graphics.DrawString(p.Text, Me.Font, SystemBrushes.ControlText, textArea, format)
                 End Using
+                e.Graphics.Restore(state)
             Next
         End Sub
 
