@@ -79,17 +79,20 @@ Public Class PanelEventTests
     End Sub
 
     <Fact>
-    Public Sub AGroupLeftEmptyByADragGoesUnlessItIsStatic()
+    Public Sub DropsOntoAPanelMakeAGroupAndAGroupLeftEmptyGoesUnlessStatic()
         Dim taskPane As UIPanelGroup = Me.Form.uipTaskPane
         taskPane.GroupStyle = PanelGroupStyle.HorizontalTiles
         For Each p As UIPanelBase In {Me.Form.uipHelp, Me.Form.uipSearch}
             Drag(p, Me.Form.PointToScreen(New Point(3, Me.Form.ClientSize.Height \ 2)))
         Next
         taskPane.StaticGroup = False
-        Drag(Me.Form.uipClipboard, Me.Form.PointToScreen(New Point(3, Me.Form.ClientSize.Height \ 2)))
-        Assert.Equal(DockStyle.Left, Me.Form.uipClipboard.Dock)
+        Dim help As UIPanel = Me.Form.uipHelp
+        Drag(Me.Form.uipClipboard, help.PointToScreen(New Point(help.Width \ 2, help.Height \ 2)))
         Assert.DoesNotContain(taskPane, Me.Form.UiPanelManager1.Panels)
         Assert.Null(taskPane.Parent)
+        Dim joined As UIPanelGroup = Me.Form.UiPanelManager1.Panels.OfType(Of UIPanelGroup)().Single(Function(g) g.Panels.Contains(help))
+        Assert.Equal({help, Me.Form.uipClipboard}, joined.Panels)
+        Assert.Equal(DockStyle.Left, joined.Dock)
 
         Dim navigator As UIPanelGroup = Me.Form.uipOutlookNavigator
         navigator.GroupStyle = PanelGroupStyle.VerticalTiles

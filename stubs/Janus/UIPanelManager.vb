@@ -411,8 +411,9 @@ Namespace Janus.Windows.UI.Dock
 
         ''' <summary>
         ''' Drops a dragged panel: near an edge of the window it docks there; onto a group that
-        ''' allows drops it joins that group; elsewhere in the window it docks at the nearest edge;
-        ''' outside it floats there. A group left empty goes unless it is static.
+        ''' allows drops it joins that group, onto a panel that allows them the two become a tab
+        ''' group in its place; elsewhere in the window it docks at the nearest edge; outside it
+        ''' floats there. A group left empty goes unless it is static.
         ''' </summary>
         Friend Sub DropPanel(ByVal panel As UIPanelBase, ByVal screenPoint As Point)
             Dim c As ContainerControl = Me.ContainerControl
@@ -420,23 +421,25 @@ Namespace Janus.Windows.UI.Dock
             Dim pt As Point = c.PointToClient(screenPoint)
             Dim area As Rectangle = c.ClientRectangle
             Dim distances() As Integer = {pt.Y - area.Top, pt.X - area.Left, area.Right - pt.X, area.Bottom - pt.Y}
-            Dim target As UIPanelGroup = Nothing
+            Dim target As UIPanelBase = Nothing
             If TypeOf panel Is UIPanel AndAlso distances.Min() > EdgeWidth Then
-                target = Me.AllPanels().OfType(Of UIPanelGroup)().FirstOrDefault(
-                    Function(g) g IsNot oldGroup AndAlso Not g.IsClosed AndAlso g.Visible AndAlso g.Parent IsNot Nothing AndAlso
-                        UIPanelBase.Allows(g.AllowPanelDrop) AndAlso g.RectangleToScreen(g.ClientRectangle).Contains(screenPoint))
+                target = Me.Panels.FirstOrDefault(
+                    Function(p) p IsNot panel AndAlso p IsNot oldGroup AndAlso Not p.IsClosed AndAlso p.Visible AndAlso p.Parent IsNot Nothing AndAlso
+                        UIPanelBase.Allows(p.AllowPanelDrop) AndAlso p.RectangleToScreen(p.ClientRectangle).Contains(screenPoint))
             End If
-            If oldGroup IsNot Nothing Then
-                oldGroup.Panels.Remove(panel)
-            ElseIf target IsNot Nothing Then
-                Me.Panels.Remove(panel)
-            Else
-                Me.Unplace(panel)
-            End If
+            If oldGroup IsNot Nothing Then oldGroup.Panels.Remove(panel) Else Me.Panels.Remove(panel)
             panel.StoreAutoHide(False)
-            If target IsNot Nothing Then
-                target.Panels.Add(panel)
-                target.SelectedPanel = panel
+            Dim group As UIPanelGroup = TryCast(target, UIPanelGroup)
+            If target IsNot Nothing AndAlso group Is Nothing Then
+                group = New UIPanelGroup With {.DockStyle = target.DockStyle, .DockState = target.DockState, .Size = target.Size, .FloatBounds = target.FindForm().Bounds}
+                If target.Parent Is c Then group.DockIndex = c.Controls.GetChildIndex(If(target.Splitter, CType(target, Control)))
+                Me.Panels.Remove(target)
+                group.Panels.Add(target)
+                Me.Panels.Add(group)
+            End If
+            If group IsNot Nothing Then
+                group.Panels.Add(panel)
+                group.SelectedPanel = panel
             Else
                 If area.Contains(pt) Then
                     panel.DockStyle = CType(Array.IndexOf(distances, distances.Min()), PanelDockStyle)
@@ -445,11 +448,9 @@ Namespace Janus.Windows.UI.Dock
                     panel.DockState = PanelDockState.Floating
                     panel.FloatBounds = New Rectangle(screenPoint, panel.Size)
                 End If
-                If Me.Panels.Contains(panel) Then Me.Place(panel) Else Me.Panels.Add(panel)
+                Me.Panels.Add(panel)
             End If
-            If oldGroup IsNot Nothing AndAlso oldGroup.Panels.Count = 0 AndAlso Not oldGroup.StaticGroup Then
-                If oldGroup.ParentGroup IsNot Nothing Then oldGroup.ParentGroup.Panels.Remove(oldGroup) Else Me.Panels.Remove(oldGroup)
-            End If
+            If oldGroup IsNot Nothing AndAlso oldGroup.Panels.Count = 0 AndAlso Not oldGroup.StaticGroup Then Me.Panels.Remove(oldGroup)
             RaiseEvent PanelDrop(Me, New PanelDragDropEventArgs(panel))
         End Sub
 
