@@ -14,6 +14,7 @@ Public Class StartTests
         Assert.Equal(DockStyle.Bottom, f.uipExtra.Dock)
         Assert.Equal(DockStyle.Fill, f.uipContent.Dock)
         Assert.Same(f, f.uipOutlookNavigator.Parent)
+        Assert.IsType(Of Splitter)(f.Controls(f.Controls.GetChildIndex(f.uipOutlookNavigator) - 1))
         Assert.True(f.uipContent.Bounds.IntersectsWith(f.uipExtra.Bounds) = False AndAlso f.uipContent.Right <= f.uipTaskPane.Left)
 
         Assert.Equal({"Import Export", "To Do", "Contacts", "Tasks"}, f.uipOutlookNavigator.Panels.Cast(Of UIPanelBase).Select(Function(p) p.Text))
