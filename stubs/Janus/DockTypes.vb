@@ -148,7 +148,6 @@ Namespace Janus.Windows.UI.Dock
     ''' <summary>
     ''' The manager's settings for every panel that sets no value of its own; a change shows at once.
     ''' </summary>
-    <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class PanelSettings
         Private ReadOnly manager As UIPanelManager
         Private m_innerAreaStyle As PanelInnerAreaStyle = PanelInnerAreaStyle.ColorSchemeBorder

@@ -20,7 +20,6 @@ Namespace Janus.Windows.UI
     ''' <summary>
     ''' The look of a text: its colour (Empty keeps the control's) and whether it is bold.
     ''' </summary>
-    <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class FormatStyle
         Public Property ForeColor As Color = Color.Empty
         Public Property FontBold As TriState = TriState.Empty
@@ -29,7 +28,6 @@ Namespace Janus.Windows.UI
     ''' <summary>
     ''' The format styles of a tab: always, under the mouse and when selected.
     ''' </summary>
-    <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class StateStyles
         Public ReadOnly Property FormatStyle As New Global.Janus.Windows.UI.FormatStyle
         Public ReadOnly Property HotFormatStyle As New Global.Janus.Windows.UI.FormatStyle
