@@ -103,11 +103,12 @@ Namespace Janus.Windows.UI.Dock
 
         Private Sub PanelRemoved(ByVal panel As UIPanelBase)
             panel.ParentGroup = Nothing
-            If panel.Parent IsNot Nothing Then panel.Parent.Controls.Remove(panel)
-            If panel Is Me.m_selectedPanel Then Me.SelectPanel(Me.OpenPanels().FirstOrDefault())
-            Me.Rebuild()
+            Me.PanelClosed(panel)
         End Sub
 
+        ''' <summary>
+        ''' Takes a closed or removed panel out of view and shows the first open one instead.
+        ''' </summary>
         Friend Sub PanelClosed(ByVal panel As UIPanelBase)
             If panel.Parent IsNot Nothing Then panel.Parent.Controls.Remove(panel)
             If panel Is Me.m_selectedPanel Then Me.SelectPanel(Me.OpenPanels().FirstOrDefault())
