@@ -82,7 +82,7 @@ Public Class DialogTests
                                        Assert.Equal({"Left", "Right", "Top", "Bottom"}, d.cboDockStyle.Items.Cast(Of Object).Select(Function(i) i.ToString()))
                                        Assert.Equal({"Default", "ToolBars", "PropertyPage", "NavBar"}, d.cboCaptionStyle.Items.Cast(Of Object).Select(Function(i) i.ToString()))
                                        grid = d.propertyGrid1.SelectedObject
-                                       CType(grid, UIPanelGroup).Text = "Mine"
+                                       TypeDescriptor.GetProperties(grid, {BrowsableAttribute.Yes})("Text").SetValue(grid, "Mine")
                                        d.cboGroupStyle.SelectedItem = PanelGroupStyle.Tab
                                        d.cboDockStyle.SelectedItem = PanelDockStyle.Bottom
                                        d.chkEntityPanel.Checked = True

@@ -66,10 +66,16 @@ Public Class PanelEventTests
     <Fact>
     Public Sub DraggingACaptionDocksThePanelAtAnEdgeOrAddsItToAGroup()
         Dim extra As UIPanel = Me.Form.uipExtra
-        Drag(extra, Me.Form.PointToScreen(New Point(Me.Form.ClientSize.Width \ 2, 3)))
+        Dim height As Integer = extra.Height
+        CaptionButton(extra, "Auto Hide").PerformClick()
+        Press(Me.Strip(DockStyle.Bottom))
+        CaptionButton(extra, "Auto Hide").PerformClick()
+        Drag(extra, Me.Form.PointToScreen(New Point(Me.Form.ClientSize.Width - 3, Me.Form.ClientSize.Height \ 2)))
         Assert.Equal({"PanelStartDrag uipExtra", "PanelDrop uipExtra"}, Me.Rows().Where(Function(r) r.Contains("Dr")))
-        Assert.Equal(DockStyle.Top, extra.Dock)
-        Assert.Equal(0, extra.Top)
+        Assert.Equal(DockStyle.Right, extra.Dock)
+        Assert.Equal(Me.Form.ClientSize.Width, extra.Right)
+        Assert.Equal(height, extra.Width)
+        Assert.True(Me.Form.uipContent.Width > 0)
 
         Dim taskPane As UIPanelGroup = Me.Form.uipTaskPane
         Drag(extra, taskPane.PointToScreen(New Point(taskPane.Width \ 2, taskPane.Height \ 2)))

@@ -124,6 +124,19 @@ Namespace Janus.Windows.UI.Dock
             Me.Caption.UpdateLook()
         End Sub
 
+        ''' <summary>
+        ''' The caption's text, which a property grid shows and edits too.
+        ''' </summary>
+        <Browsable(True), EditorBrowsable(EditorBrowsableState.Always)>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = value
+            End Set
+        End Property
+
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
             Me.Caption.Invalidate()

@@ -256,6 +256,13 @@ Namespace Janus.Windows.UI.Dock
         End Function
 
         ''' <summary>
+        ''' True for the left and right edges, across which a panel's depth is its width.
+        ''' </summary>
+        Friend Shared Function IsSide(ByVal edge As PanelDockStyle) As Boolean
+            Return edge = PanelDockStyle.Left OrElse edge = PanelDockStyle.Right
+        End Function
+
+        ''' <summary>
         ''' Shows a panel of the manager's own by its dock state: docked at its edge, with a
         ''' splitter where AllowResize allows, on its edge's auto-hide strip, or floating in a
         ''' tool window of its own.
@@ -412,12 +419,16 @@ Namespace Janus.Windows.UI.Dock
         ''' <summary>
         ''' Drops a dragged panel: near an edge of the window it docks there; onto a group that
         ''' allows drops it joins that group, onto a panel that allows them the two become a tab
-        ''' group in its place; elsewhere in the window it docks at the nearest edge; outside it
-        ''' floats there. A group left empty goes unless it is static.
+        ''' group in its place; elsewhere in the window it docks at the nearest edge, as deep as it
+        ''' was across the edge it left; outside it floats there. A group left empty goes unless it
+        ''' is static.
         ''' </summary>
         Friend Sub DropPanel(ByVal panel As UIPanelBase, ByVal screenPoint As Point)
             Dim c As ContainerControl = Me.ContainerControl
             Dim oldGroup As UIPanelGroup = panel.ParentGroup
+            Dim old As UIPanelBase = If(oldGroup, panel)
+            Dim keepsDepth As Boolean = old.DockState = PanelDockState.Docked AndAlso old.DockStyle <> PanelDockStyle.Fill
+            Dim depth As Integer = If(IsSide(old.DockStyle), panel.Width, panel.Height)
             Dim pt As Point = c.PointToClient(screenPoint)
             Dim area As Rectangle = c.ClientRectangle
             Dim distances() As Integer = {pt.Y - area.Top, pt.X - area.Left, area.Right - pt.X, area.Bottom - pt.Y}
@@ -443,6 +454,7 @@ Namespace Janus.Windows.UI.Dock
             Else
                 If area.Contains(pt) Then
                     panel.DockStyle = CType(Array.IndexOf(distances, distances.Min()), PanelDockStyle)
+                    If keepsDepth Then panel.Size = If(IsSide(panel.DockStyle), New Size(depth, panel.Height), New Size(panel.Width, depth))
                     panel.DockState = PanelDockState.Docked
                 Else
                     panel.DockState = PanelDockState.Floating
@@ -480,7 +492,7 @@ Namespace Janus.Windows.UI.Dock
 
         Private ReadOnly Property Vertical As Boolean
             Get
-                Return Me.edge = PanelDockStyle.Left OrElse Me.edge = PanelDockStyle.Right
+                Return UIPanelManager.IsSide(Me.edge)
             End Get
         End Property
 
