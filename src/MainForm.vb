@@ -68,7 +68,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub uiPanelManager1_PanelClosed(ByVal sender As Object, ByVal e As Janus.Windows.UI.Dock.PanelActionEventArgs) Handles UiPanelManager1.PanelClosedChanged
-        AddListViewItem("PanelClosing", e.Panel.Name)
+        AddListViewItem("PanelClosed", e.Panel.Name)
 
     End Sub
 

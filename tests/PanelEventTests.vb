@@ -60,7 +60,7 @@ Public Class PanelEventTests
         cancel = False
         CaptionButton(Me.Form.uipExtra, "Close").PerformClick()
         Assert.Null(Me.Form.uipExtra.Parent)
-        Assert.Equal({"ClosingPanel uipExtra", "ClosingPanel uipExtra", "PanelClosing uipExtra"}, Me.Rows().Where(Function(r) r.Contains("Clos")))
+        Assert.Equal({"ClosingPanel uipExtra", "ClosingPanel uipExtra", "PanelClosed uipExtra"}, Me.Rows().Where(Function(r) r.Contains("Clos")))
     End Sub
 
     <Fact>
