@@ -33,7 +33,7 @@ Partial Class NewGroupForm
         Me.chkAllowDrop = New System.Windows.Forms.CheckBox
         Me.cboCaptionStyle = New System.Windows.Forms.ComboBox
         Me.lblCaptionStyle = New System.Windows.Forms.Label
-        Me.chkEntityPanel = New System.Windows.Forms.CheckBox
+        Me.chkStaticGroup = New System.Windows.Forms.CheckBox
         Me.cboGroupStyle = New System.Windows.Forms.ComboBox
         Me.uiTabPage2 = New Janus.Windows.UI.Tab.UITabPage
         Me.propertyGrid1 = New System.Windows.Forms.PropertyGrid
@@ -69,7 +69,7 @@ Partial Class NewGroupForm
         Me.uiTabPage1.Controls.Add(Me.chkAllowDrop)
         Me.uiTabPage1.Controls.Add(Me.cboCaptionStyle)
         Me.uiTabPage1.Controls.Add(Me.lblCaptionStyle)
-        Me.uiTabPage1.Controls.Add(Me.chkEntityPanel)
+        Me.uiTabPage1.Controls.Add(Me.chkStaticGroup)
         Me.uiTabPage1.Controls.Add(Me.cboGroupStyle)
         Me.uiTabPage1.Location = New System.Drawing.Point(1, 21)
         Me.uiTabPage1.Name = "uiTabPage1"
@@ -188,15 +188,15 @@ Partial Class NewGroupForm
         Me.lblCaptionStyle.TabIndex = 6
         Me.lblCaptionStyle.Text = "Caption Style:"
         '
-        'chkEntityPanel
+        'chkStaticGroup
         '
-        Me.chkEntityPanel.BackColor = System.Drawing.Color.Transparent
-        Me.chkEntityPanel.Location = New System.Drawing.Point(16, 192)
-        Me.chkEntityPanel.Name = "chkEntityPanel"
-        Me.chkEntityPanel.Size = New System.Drawing.Size(160, 16)
-        Me.chkEntityPanel.TabIndex = 0
-        Me.chkEntityPanel.Text = "Static Group"
-        Me.chkEntityPanel.UseVisualStyleBackColor = False
+        Me.chkStaticGroup.BackColor = System.Drawing.Color.Transparent
+        Me.chkStaticGroup.Location = New System.Drawing.Point(16, 192)
+        Me.chkStaticGroup.Name = "chkStaticGroup"
+        Me.chkStaticGroup.Size = New System.Drawing.Size(160, 16)
+        Me.chkStaticGroup.TabIndex = 0
+        Me.chkStaticGroup.Text = "Static Group"
+        Me.chkStaticGroup.UseVisualStyleBackColor = False
         '
         'cboGroupStyle
         '
@@ -280,7 +280,7 @@ Partial Class NewGroupForm
     Friend WithEvents chkAllowDrop As System.Windows.Forms.CheckBox
     Friend WithEvents cboCaptionStyle As System.Windows.Forms.ComboBox
     Friend WithEvents lblCaptionStyle As System.Windows.Forms.Label
-    Friend WithEvents chkEntityPanel As System.Windows.Forms.CheckBox
+    Friend WithEvents chkStaticGroup As System.Windows.Forms.CheckBox
     Friend WithEvents cboGroupStyle As System.Windows.Forms.ComboBox
     Friend WithEvents uiTabPage2 As Janus.Windows.UI.Tab.UITabPage
     Friend WithEvents propertyGrid1 As System.Windows.Forms.PropertyGrid

@@ -26,7 +26,7 @@ Partial Public Class NewGroupForm
             pg.DockState = CInt(cboDockState.SelectedItem)
             pg.GroupStyle = CInt(cboGroupStyle.SelectedItem)
             pg.CaptionStyle = CInt(cboCaptionStyle.SelectedItem)
-            pg.StaticGroup = chkEntityPanel.Checked
+            pg.StaticGroup = chkStaticGroup.Checked
             If (chkAllowDrop.Checked) Then
                 pg.AllowPanelDrop = Janus.Windows.UI.InheritableBoolean.True
             Else

@@ -85,7 +85,7 @@ Public Class DialogTests
                                        TypeDescriptor.GetProperties(grid, {BrowsableAttribute.Yes})("Text").SetValue(grid, "Mine")
                                        d.cboGroupStyle.SelectedItem = PanelGroupStyle.Tab
                                        d.cboDockStyle.SelectedItem = PanelDockStyle.Bottom
-                                       d.chkEntityPanel.Checked = True
+                                       d.chkStaticGroup.Checked = True
                                        d.btnOK.PerformClick()
                                    End Sub)
         Me.Form.btnNewGroup.PerformClick()
