@@ -60,30 +60,30 @@ Partial Public Class NewGroupForm
 
     ''' <summary>
     ''' The first item added to each list becomes its default selection, e.g. dock style starts at
-    ''' value 1.
+    ''' Left.
     ''' </summary>
     Private Sub FillCombos()
-        cboDockStyle.Items.Add(CType(1, PanelDockStyle))
-        cboDockStyle.Items.Add(CType(2, PanelDockStyle))
-        cboDockStyle.Items.Add(CType(0, PanelDockStyle))
-        cboDockStyle.Items.Add(CType(3, PanelDockStyle))
+        cboDockStyle.Items.Add(PanelDockStyle.Left)
+        cboDockStyle.Items.Add(PanelDockStyle.Right)
+        cboDockStyle.Items.Add(PanelDockStyle.Top)
+        cboDockStyle.Items.Add(PanelDockStyle.Bottom)
         cboDockStyle.SelectedIndex = 0
 
-        cboDockState.Items.Add(CType(0, PanelDockState))
-        cboDockState.Items.Add(CType(1, PanelDockState))
+        cboDockState.Items.Add(PanelDockState.Docked)
+        cboDockState.Items.Add(PanelDockState.Floating)
         cboDockState.SelectedIndex = 0
 
-        cboGroupStyle.Items.Add(CType(2, PanelGroupStyle))
-        cboGroupStyle.Items.Add(CType(3, PanelGroupStyle))
-        cboGroupStyle.Items.Add(CType(4, PanelGroupStyle))
-        cboGroupStyle.Items.Add(CType(0, PanelGroupStyle))
-        cboGroupStyle.Items.Add(CType(1, PanelGroupStyle))
+        cboGroupStyle.Items.Add(PanelGroupStyle.Tab)
+        cboGroupStyle.Items.Add(PanelGroupStyle.Outlook)
+        cboGroupStyle.Items.Add(PanelGroupStyle.TaskList)
+        cboGroupStyle.Items.Add(PanelGroupStyle.HorizontalTiles)
+        cboGroupStyle.Items.Add(PanelGroupStyle.VerticalTiles)
         cboGroupStyle.SelectedIndex = 0
 
-        cboCaptionStyle.Items.Add(CType(0, PanelCaptionStyle))
-        cboCaptionStyle.Items.Add(CType(2, PanelCaptionStyle))
-        cboCaptionStyle.Items.Add(CType(3, PanelCaptionStyle))
-        cboCaptionStyle.Items.Add(CType(1, PanelCaptionStyle))
+        cboCaptionStyle.Items.Add(PanelCaptionStyle.Default)
+        cboCaptionStyle.Items.Add(PanelCaptionStyle.ToolBars)
+        cboCaptionStyle.Items.Add(PanelCaptionStyle.PropertyPage)
+        cboCaptionStyle.Items.Add(PanelCaptionStyle.NavBar)
         cboCaptionStyle.SelectedIndex = 0
 
     End Sub

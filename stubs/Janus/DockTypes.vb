@@ -3,7 +3,7 @@
 Namespace Janus.Windows.UI.Dock
 
     ''' <summary>
-    ''' The edge a panel docks at. NewGroupForm lists 1, 2, 0, 3 for Left, Right, Top, Bottom.
+    ''' The edge a panel docks at.
     ''' </summary>
     Public Enum PanelDockStyle
         Top = 0
@@ -30,8 +30,7 @@ Namespace Janus.Windows.UI.Dock
     End Enum
 
     ''' <summary>
-    ''' The look of a caption. Default takes the group's, then the manager's style. NewGroupForm
-    ''' lists 0, 2, 3, 1 for Default, ToolBars, PropertyPage, NavBar.
+    ''' The look of a caption. Default takes the group's, then the manager's style.
     ''' </summary>
     Public Enum PanelCaptionStyle
         [Default] = 0
