@@ -22,10 +22,10 @@ Partial Public Class NewGroupForm
 
         ' Only OK adds the group; on Cancel pg is dropped and panelManager is left unchanged.
         If (Me.ShowDialog() = DialogResult.OK) Then
-            pg.DockStyle = CInt(cboDockStyle.SelectedItem)
-            pg.DockState = CInt(cboDockState.SelectedItem)
-            pg.GroupStyle = CInt(cboGroupStyle.SelectedItem)
-            pg.CaptionStyle = CInt(cboCaptionStyle.SelectedItem)
+            pg.DockStyle = CType(cboDockStyle.SelectedItem, PanelDockStyle)
+            pg.DockState = CType(cboDockState.SelectedItem, PanelDockState)
+            pg.GroupStyle = CType(cboGroupStyle.SelectedItem, PanelGroupStyle)
+            pg.CaptionStyle = CType(cboCaptionStyle.SelectedItem, PanelCaptionStyle)
             pg.StaticGroup = chkStaticGroup.Checked
             If (chkAllowDrop.Checked) Then
                 pg.AllowPanelDrop = Janus.Windows.UI.InheritableBoolean.True

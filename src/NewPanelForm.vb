@@ -28,10 +28,10 @@ Public Class NewPanelForm
             panel.Text = Me.txtText.Text
             ' The combos are DropDownList with SelectedIndex 0, so SelectedItem always holds one
             ' of the listed enum values, never Nothing.
-            panel.DockStyle = CInt(Me.cboDockStyle.SelectedItem)
-            panel.DockState = CInt(Me.cboDockState.SelectedItem)
-            panel.InnerAreaStyle = CInt(Me.cboInnerStyle.SelectedItem)
-            panel.CaptionStyle = CInt(Me.cboCaptionStyle.SelectedItem)
+            panel.DockStyle = CType(Me.cboDockStyle.SelectedItem, Janus.Windows.UI.Dock.PanelDockStyle)
+            panel.DockState = CType(Me.cboDockState.SelectedItem, Janus.Windows.UI.Dock.PanelDockState)
+            panel.InnerAreaStyle = CType(Me.cboInnerStyle.SelectedItem, Janus.Windows.UI.Dock.PanelInnerAreaStyle)
+            panel.CaptionStyle = CType(Me.cboCaptionStyle.SelectedItem, Janus.Windows.UI.Dock.PanelCaptionStyle)
 
             If Me.chkAllowDrop.Checked Then
                 panel.AllowPanelDrop = Janus.Windows.UI.InheritableBoolean.True
