@@ -23,8 +23,7 @@ Public Class NewPanelForm
         ' Items are appended rather than replaced, so each call adds another full set.
         Me.FillCombos()
 
-        Dim dr As DialogResult = Me.ShowDialog
-        If dr = Windows.Forms.DialogResult.OK Then
+        If Me.ShowDialog() = Windows.Forms.DialogResult.OK Then
             panel.Text = Me.txtText.Text
             ' The combos are DropDownList with SelectedIndex 0, so SelectedItem always holds one
             ' of the listed enum values, never Nothing.
