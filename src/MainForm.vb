@@ -13,11 +13,12 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Appends one row to the event log: text goes in the Event column, text2 in the Item column.
+    ''' Appends one row to the event log: eventName goes in the Event column, itemName in the Item
+    ''' column.
     ''' </summary>
-    Private Sub AddListViewItem(ByVal text As String, ByVal text2 As String)
-        Dim newItem As New ListViewItem(text)
-        newItem.SubItems.Add(text2)
+    Private Sub AddListViewItem(ByVal eventName As String, ByVal itemName As String)
+        Dim newItem As New ListViewItem(eventName)
+        newItem.SubItems.Add(itemName)
         listView1.Items.Add(newItem)
 
         ' Index is valid only after the Add above; scrolls the log so the newest event stays in
